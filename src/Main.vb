@@ -15,7 +15,7 @@ Public Class Main
         Dim handlers = New DiscordRPC.DiscordEventHandlers()
         handlers.Ready = New DiscordRPC.Discord_Ready(AddressOf IsReady)
         ' Initialize runs before the first presence update below is sent.
-        DiscordRPC.Discord_Initialize(APPLICATION_ID, handlers, 1, 0)
+        DiscordRPC.Discord_Initialize(APPLICATION_ID, handlers, 1, IntPtr.Zero)
 
         Dim discPresence = New DiscordRPC.DiscordRichPresence()
         discPresence.Details = APP_Details
